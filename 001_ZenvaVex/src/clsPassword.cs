@@ -60,13 +60,12 @@ namespace ZenvaVex
 			string strUpperChars = mfnc_strLeave(_UpperList, _BlackList);
 			strLowerChars = mfnc_strLeave(_LowerList, _BlackList);
 			strSignChars = mfnc_strLeave(_SignList, _BlackList);
-			intNumeric = _NumericCount;
-			intUpper = _UpperCount;
-			intLower = _LowerCount;
-			intSign = _SignCount;
-			// Stops once the result reaches MaxLength or every required count is used up. A
-			// required count whose category is switched off never decrements, so with a nonzero
-			// count for a disabled category the loop only ends when MaxLength is reached.
+			// A category that is switched off adds nothing, so its required count is not waited for.
+			intNumeric = _IsNumeric ? _NumericCount : 0;
+			intUpper = _IsUpper ? _UpperCount : 0;
+			intLower = _IsLower ? _LowerCount : 0;
+			intSign = _IsSign ? _SignCount : 0;
+			// Stops once the result reaches MaxLength or every required count is used up.
 			while (!(strResult.Length == _MaxLength || checked(intUpper + intLower + intNumeric + intSign) == 0))
 			{
 				// Picks a category at random each pass; passes that hit a category that is
@@ -110,9 +109,9 @@ namespace ZenvaVex
 			if (_IsNumeric) strPool += strNumericChars;
 			if (_IsSign) strPool += strSignChars;
 			// Pads with characters from every enabled category up to MaxLength, so generated
-			// passwords always have exactly MaxLength characters. If every category is disabled or
-			// blacklisted the pool is empty and this loop never ends.
-			while (strResult.Length != _MaxLength)
+			// passwords have exactly MaxLength characters. If every category is disabled or
+			// blacklisted the pool is empty and padding stops with what could be made.
+			while (strPool.Length > 0 && strResult.Length != _MaxLength)
 			{
 				strResult += Strings.Mid(strPool, checked(mfnc_intRandom(strPool.Length) + 1), 1);
 			}
