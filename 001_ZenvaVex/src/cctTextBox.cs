@@ -88,8 +88,13 @@ namespace ZenvaVex.CustomControl
 		{
 			if (_StyleMode != genm_StyleMode.smNumeric) return true;
 			decimal decValue;
-			return decimal.TryParse(Value, NumberStyles.Any, CultureInfo.CurrentCulture, out decValue)
-				&& decValue >= _MinValue && decValue <= _MaxValue;
+			return mfnc_blnToDecimal(Value, out decValue) && decValue >= _MinValue && decValue <= _MaxValue;
+		}
+
+		// The one rule for what counts as a number, shared by the error check and Value.
+		private static bool mfnc_blnToDecimal(string strValue, out decimal decValue)
+		{
+			return decimal.TryParse(strValue, NumberStyles.Any, CultureInfo.CurrentCulture, out decValue);
 		}
 
 		public string Value
@@ -100,13 +105,13 @@ namespace ZenvaVex.CustomControl
 				// An empty number box reads as 0; formatting from FormatString is dropped.
 				if (Text.Length == 0) return "0";
 				decimal decValue;
-				if (decimal.TryParse(Text, NumberStyles.Any, CultureInfo.CurrentCulture, out decValue)) return decValue.ToString();
+				if (mfnc_blnToDecimal(Text, out decValue)) return decValue.ToString();
 				return Text;
 			}
 			set
 			{
 				decimal decValue;
-				if (_FormatString.Length > 0 && decimal.TryParse(value, NumberStyles.Any, CultureInfo.CurrentCulture, out decValue))
+				if (_FormatString.Length > 0 && mfnc_blnToDecimal(value, out decValue))
 				{
 					Text = decValue.ToString(_FormatString);
 				}
