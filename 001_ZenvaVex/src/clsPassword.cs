@@ -60,11 +60,12 @@ namespace ZenvaVex
 			string strUpperChars = mfnc_strLeave(_UpperList, _BlackList);
 			strLowerChars = mfnc_strLeave(_LowerList, _BlackList);
 			strSignChars = mfnc_strLeave(_SignList, _BlackList);
-			// A category that is switched off adds nothing, so its required count is not waited for.
-			intNumeric = _IsNumeric ? _NumericCount : 0;
-			intUpper = _IsUpper ? _UpperCount : 0;
-			intLower = _IsLower ? _LowerCount : 0;
-			intSign = _IsSign ? _SignCount : 0;
+			// A category that is switched off adds nothing, and a count below zero never counts down
+			// to zero, so neither is waited for.
+			intNumeric = _IsNumeric ? Math.Max(_NumericCount, 0) : 0;
+			intUpper = _IsUpper ? Math.Max(_UpperCount, 0) : 0;
+			intLower = _IsLower ? Math.Max(_LowerCount, 0) : 0;
+			intSign = _IsSign ? Math.Max(_SignCount, 0) : 0;
 			// Stops once the result reaches MaxLength or every required count is used up.
 			while (!(strResult.Length == _MaxLength || checked(intUpper + intLower + intNumeric + intSign) == 0))
 			{

@@ -86,6 +86,13 @@ namespace ZenvaVex.Tests
 		}
 
 		[Fact]
+		public void NegativeRequiredCountDoesNotHang()
+		{
+			var objPassword = new clsPassword { NeedSignCount = -1 };
+			Assert.Equal(8, GenerateWithin5Seconds(objPassword).Length);
+		}
+
+		[Fact]
 		public void EmptyPoolDoesNotHang()
 		{
 			var objPassword = new clsPassword { IsNumericUse = false, IsUpperUse = false, IsLowerUse = false, IsSignUse = false };
