@@ -257,7 +257,7 @@ namespace ZenvaVex
 			return strResult;
 		}
 
-		private bool mfnc_blnCheckFiger()
+		private bool mfnc_blnCheckFigure()
 		{
 			bool blnResult = false;
 			string strMessage = "";
@@ -312,7 +312,7 @@ namespace ZenvaVex
 				// back if the check fails, so an invalid value leaves the property unchanged.
 				int intOld = _MaxLength;
 				_MaxLength = value;
-				if (mfnc_blnCheckFiger() == false) _MaxLength = intOld;
+				if (mfnc_blnCheckFigure() == false) _MaxLength = intOld;
 			}
 		}
 
@@ -323,7 +323,7 @@ namespace ZenvaVex
 			{
 				int intOld = _MinLength;
 				_MinLength = value;
-				if (mfnc_blnCheckFiger() == false) _MinLength = intOld;
+				if (mfnc_blnCheckFigure() == false) _MinLength = intOld;
 			}
 		}
 
@@ -334,7 +334,7 @@ namespace ZenvaVex
 			{
 				int intOld = _NumericCount;
 				_NumericCount = value;
-				if (mfnc_blnCheckFiger() == false) _NumericCount = intOld;
+				if (mfnc_blnCheckFigure() == false) _NumericCount = intOld;
 			}
 		}
 
@@ -345,7 +345,7 @@ namespace ZenvaVex
 			{
 				int intOld = _UpperCount;
 				_UpperCount = value;
-				if (mfnc_blnCheckFiger() == false) _UpperCount = intOld;
+				if (mfnc_blnCheckFigure() == false) _UpperCount = intOld;
 			}
 		}
 
@@ -356,7 +356,7 @@ namespace ZenvaVex
 			{
 				int intOld = _LowerCount;
 				_LowerCount = value;
-				if (mfnc_blnCheckFiger() == false) _LowerCount = intOld;
+				if (mfnc_blnCheckFigure() == false) _LowerCount = intOld;
 			}
 		}
 
@@ -367,7 +367,7 @@ namespace ZenvaVex
 			{
 				int intOld = _SignCount;
 				_SignCount = value;
-				if (mfnc_blnCheckFiger() == false) _SignCount = intOld;
+				if (mfnc_blnCheckFigure() == false) _SignCount = intOld;
 			}
 		}
 
