@@ -51,7 +51,6 @@ namespace ZenvaVex
 			int intLower, intNumeric, intSign, intUpper;
 			string strPool, strLowerChars, strNumericChars;
 			string strResult = "";
-			strPool = "";
 
 			// Blacklisted characters are removed from each list so generated passwords never trip
 			// the blacklist check.
@@ -77,29 +76,29 @@ namespace ZenvaVex
 					case 0:
 						if (_IsUpper && strResult.Length < _MaxLength && intUpper > 0)
 						{
-							strResult += Strings.Mid(strUpperChars, checked(mfnc_intRandom(strUpperChars.Length) + 1), 1);
-							if (intUpper > 0) intUpper = checked(intUpper - 1);
+							strResult += Strings.Mid(strUpperChars, mfnc_intRandom(strUpperChars.Length) + 1, 1);
+							if (intUpper > 0) intUpper--;
 						}
 						break;
 					case 1:
 						if (_IsLower && strResult.Length < _MaxLength && intLower > 0)
 						{
-							strResult += Strings.Mid(strLowerChars, checked(mfnc_intRandom(strLowerChars.Length) + 1), 1);
-							if (intLower > 0) intLower = checked(intLower - 1);
+							strResult += Strings.Mid(strLowerChars, mfnc_intRandom(strLowerChars.Length) + 1, 1);
+							if (intLower > 0) intLower--;
 						}
 						break;
 					case 2:
 						if (_IsNumeric && strResult.Length < _MaxLength && intNumeric > 0)
 						{
-							strResult += Strings.Mid(strNumericChars, checked(mfnc_intRandom(strNumericChars.Length) + 1), 1);
-							if (intNumeric > 0) intNumeric = checked(intNumeric - 1);
+							strResult += Strings.Mid(strNumericChars, mfnc_intRandom(strNumericChars.Length) + 1, 1);
+							if (intNumeric > 0) intNumeric--;
 						}
 						break;
 					case 3:
 						if (_IsSign && strResult.Length < _MaxLength && intSign > 0)
 						{
-							strResult += Strings.Mid(strSignChars, checked(mfnc_intRandom(strSignChars.Length) + 1), 1);
-							if (intSign > 0) intSign = checked(intSign - 1);
+							strResult += Strings.Mid(strSignChars, mfnc_intRandom(strSignChars.Length) + 1, 1);
+							if (intSign > 0) intSign--;
 						}
 						break;
 				}
@@ -114,7 +113,7 @@ namespace ZenvaVex
 			// blacklisted the pool is empty and padding stops with what could be made.
 			while (strPool.Length > 0 && strResult.Length != _MaxLength)
 			{
-				strResult += Strings.Mid(strPool, checked(mfnc_intRandom(strPool.Length) + 1), 1);
+				strResult += Strings.Mid(strPool, mfnc_intRandom(strPool.Length) + 1, 1);
 			}
 			return strResult;
 		}
@@ -156,7 +155,7 @@ namespace ZenvaVex
 			// Everything that is not a digit, upper-case or lower-case letter counts as a symbol,
 			// including spaces, full-width and blacklisted characters; SignList is not consulted
 			// here.
-			intSign = checked(strPassword.Length - intNumeric - intUpper - intLower);
+			intSign = strPassword.Length - intNumeric - intUpper - intLower;
 			strMessage = "";
 			if (Strings.InStr(strPassword, " ", CompareMethod.Binary) > 0) strMessage = strMessage + "・スペース";
 			if (intNumeric > 0 && _IsNumeric == false) strMessage = strMessage + "・数字";
@@ -192,7 +191,7 @@ namespace ZenvaVex
 		{
 			string strFound = "";
 			string strChar = "";
-			for (int intIndex = 1; intIndex <= _BlackList.Length; intIndex = checked(intIndex + 1))
+			for (int intIndex = 1; intIndex <= _BlackList.Length; intIndex++)
 			{
 				strChar = Strings.Mid(_BlackList, intIndex, 1);
 				if (mfnc_intCharCount(strValue, strChar) > 0) strFound = strFound + "," + strChar;
@@ -204,9 +203,9 @@ namespace ZenvaVex
 		private int mfnc_intCharsCount(string strValue, string strCheckChars)
 		{
 			int intCount = 0;
-			for (int intIndex = 1; intIndex <= strCheckChars.Length; intIndex = checked(intIndex + 1))
+			for (int intIndex = 1; intIndex <= strCheckChars.Length; intIndex++)
 			{
-				intCount = checked(intCount + mfnc_intCharCount(strValue, Strings.Mid(strCheckChars, intIndex, 1)));
+				intCount = intCount + mfnc_intCharCount(strValue, Strings.Mid(strCheckChars, intIndex, 1));
 			}
 			return intCount;
 		}
@@ -214,11 +213,11 @@ namespace ZenvaVex
 		private int mfnc_intCharCount(string strValue, string strCheckChar)
 		{
 			int intCount = 0;
-			for (int intIndex = 1; intIndex <= strValue.Length; intIndex = checked(intIndex + 1))
+			for (int intIndex = 1; intIndex <= strValue.Length; intIndex++)
 			{
 				if (Strings.Mid(strValue, intIndex, 1) == strCheckChar)
 				{
-					intCount = checked(intCount + 1);
+					intCount++;
 				}
 			}
 			return intCount;
@@ -228,7 +227,7 @@ namespace ZenvaVex
 		{
 			string strFound = "";
 			string strChar;
-			for (int intIndex = 1; intIndex <= strValue.Length; intIndex = checked(intIndex + 1))
+			for (int intIndex = 1; intIndex <= strValue.Length; intIndex++)
 			{
 				strChar = Strings.Mid(strValue, intIndex, 1);
 				// A character that takes two bytes in Shift_JIS is treated as full-width;
@@ -250,7 +249,7 @@ namespace ZenvaVex
 		private string mfnc_strLeave(string strValue, string strLeave)
 		{
 			string strResult = strValue;
-			for (int intIndex = 1; intIndex <= strLeave.Length; intIndex = checked(intIndex + 1))
+			for (int intIndex = 1; intIndex <= strLeave.Length; intIndex++)
 			{
 				strResult = strResult.Replace(Strings.Mid(strLeave, intIndex, 1), "");
 			}
